@@ -103,7 +103,8 @@ Public Class Form1
         With myProcess.StartInfo
             .WindowStyle = ProcessWindowStyle.Normal
             .ErrorDialog = True
-            .FileName = TempBatPath.Text
+            .FileName = Environment.GetEnvironmentVariable("ComSpec")
+            .Arguments = "/c """ & TempBatPath.Text & """"
             .RedirectStandardOutput = False
             ' No redirection and CreateNoWindow False, so the client's output appears only in its
             ' own console window.
@@ -194,7 +195,8 @@ Public Class Form1
         With myProcess.StartInfo
             .WindowStyle = ProcessWindowStyle.Normal
             .ErrorDialog = True
-            .FileName = TempBatPath.Text
+            .FileName = Environment.GetEnvironmentVariable("ComSpec")
+            .Arguments = "/c """ & TempBatPath.Text & """"
             .RedirectStandardOutput = False
             .UseShellExecute = False
             .CreateNoWindow = False
@@ -280,7 +282,8 @@ Public Class Form1
         With myProcess.StartInfo
             .WindowStyle = ProcessWindowStyle.Normal
             .ErrorDialog = True
-            .FileName = TempBatPath.Text
+            .FileName = Environment.GetEnvironmentVariable("ComSpec")
+            .Arguments = "/c """ & TempBatPath.Text & """"
             .RedirectStandardOutput = False
             .UseShellExecute = False
             .CreateNoWindow = False
@@ -334,7 +337,8 @@ Public Class Form1
         With myProcess.StartInfo
             .WindowStyle = ProcessWindowStyle.Normal
             .ErrorDialog = True
-            .FileName = TempBatPath.Text
+            .FileName = Environment.GetEnvironmentVariable("ComSpec")
+            .Arguments = "/c """ & TempBatPath.Text & """"
             .RedirectStandardOutput = False
             .UseShellExecute = False
             .CreateNoWindow = False
@@ -422,7 +426,8 @@ Public Class Form1
         With myProcess.StartInfo
             .WindowStyle = ProcessWindowStyle.Normal
             .ErrorDialog = True
-            .FileName = TempBatPath.Text
+            .FileName = Environment.GetEnvironmentVariable("ComSpec")
+            .Arguments = "/c """ & TempBatPath.Text & """"
             .RedirectStandardOutput = False
             .UseShellExecute = False
             .CreateNoWindow = False
