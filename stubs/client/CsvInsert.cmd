@@ -1,0 +1,3 @@
+#!/bin/sh
+# Stand-in for the client's CsvInsert command: runs the stand-in client (Client.vb) under Mono.
+exec mono "$(dirname "$0")/bin/Client.exe" CsvInsert "$@"
