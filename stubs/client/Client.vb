@@ -40,13 +40,12 @@ Module Client
             End Select
             Return 0
         Catch ex As Exception
-            Console.Error.WriteLine(String.Join(" ", args.Take(1)) & ": " & ex.Message)
+            Console.Error.WriteLine(args.FirstOrDefault() & ": " & ex.Message)
             Return 1
         Finally
-            If Request Is Nothing Then
-            ElseIf Opt.ContainsKey("-debug") Then
+            If Request IsNot Nothing AndAlso Opt.ContainsKey("-debug") Then
                 Console.Error.WriteLine("request kept: " & Request)
-            Else
+            ElseIf Request IsNot Nothing Then
                 File.Delete(Request)
             End If
         End Try
