@@ -74,10 +74,10 @@ Public Class Form1
         sOutputFileName = RegFileResultPathText.Text
 
         '//注４）各オプションを、コマンドライン形式に変換する
-        sCmdArgs = sCmdArgIP & sIPaddress & sCmdArgIn & sInputFileName
+        sCmdArgs = sCmdArgIP & sIPaddress & sCmdArgIn & """" & sInputFileName & """"
         ' An empty output box sends no -out option at all.
         If (sOutputFileName <> "") Then
-            sCmdArgs = sCmdArgs & sCmdArgOut & sOutputFileName
+            sCmdArgs = sCmdArgs & sCmdArgOut & """" & sOutputFileName & """"
         End If
         ' The debug checkbox only adds -debug for the client; this form deletes nothing because of
         ' it.
@@ -93,8 +93,8 @@ Public Class Form1
         ' change this program's or the user's environment.
         SjisWriter.WriteLine("set JAVA_HOME=" & JavaHomePath.Text)
         ' The .cmd on the next line is named without a folder, so it is found only once the
-        ' current directory is the client folder.
-        SjisWriter.WriteLine("cd " & DarumaClientPath.Text)
+        ' current directory is the client folder; /d lets cd change the drive as well.
+        SjisWriter.WriteLine("cd /d " & DarumaClientPath.Text)
         SjisWriter.WriteLine("RegisterFeatureType.cmd " & sCmdArgs)
         SjisWriter.Close()
 
@@ -115,6 +115,7 @@ Public Class Form1
         ' This blocks the form until the batch ends. The wait must come before the delete below,
         ' or the batch file could be removed while it is still running.
         myProcess.WaitForExit()
+        myProcess.Close()
 
         '//注７）一時ファイル(.bat)を削除する
         If (T0CB.Checked) Then
@@ -169,9 +170,9 @@ Public Class Form1
         sOutputFileName = SaveFilePathText.Text
 
         '//注５）各オプションを、コマンドライン形式に変換する
-        sCmdArgs = sCmdArgIP & sIPaddress & sCmdArgConf & sConfigFileName & sCmdArgIn & sInputFileName
+        sCmdArgs = sCmdArgIP & sIPaddress & sCmdArgConf & """" & sConfigFileName & """" & sCmdArgIn & """" & sInputFileName & """"
         If (sOutputFileName <> "") Then
-            sCmdArgs = sCmdArgs & sCmdArgOut & sOutputFileName
+            sCmdArgs = sCmdArgs & sCmdArgOut & """" & sOutputFileName & """"
         End If
         If (T0DB.Checked) Then
             sCmdArgs = sCmdArgs & sCmdArgDebug
@@ -186,7 +187,7 @@ Public Class Form1
                                                 , False _
                                                 , System.Text.Encoding.GetEncoding("shift_jis"))
         SjisWriter.WriteLine("set JAVA_HOME=" & JavaHomePath.Text)
-        SjisWriter.WriteLine("cd " & DarumaClientPath.Text)
+        SjisWriter.WriteLine("cd /d " & DarumaClientPath.Text)
         SjisWriter.WriteLine("CsvGetFeature.cmd " & sCmdArgs)
         SjisWriter.Close()
 
@@ -203,6 +204,7 @@ Public Class Form1
         End With
         myProcess.Start()
         myProcess.WaitForExit()
+        myProcess.Close()
 
         '//注８）一時ファイル(.bat)を削除する
         If (T0CB.Checked) Then
@@ -248,9 +250,9 @@ Public Class Form1
         sOutputFileName = SubmitResultFilePathText.Text
 
         '//注５）各オプションを、コマンドライン形式に変換する
-        sCmdArgs = sCmdArgIP & sIPaddress & sCmdArgConf & sConfigFileName & sCmdArgIn & sInputFileName
+        sCmdArgs = sCmdArgIP & sIPaddress & sCmdArgConf & """" & sConfigFileName & """" & sCmdArgIn & """" & sInputFileName & """"
         If (sOutputFileName <> "") Then
-            sCmdArgs = sCmdArgs & sCmdArgOut & sOutputFileName
+            sCmdArgs = sCmdArgs & sCmdArgOut & """" & sOutputFileName & """"
         End If
         If (T0DB.Checked) Then
             sCmdArgs = sCmdArgs & sCmdArgDebug
@@ -273,7 +275,7 @@ Public Class Form1
                                                 , False _
                                                 , System.Text.Encoding.GetEncoding("shift_jis"))
         SjisWriter.WriteLine("set JAVA_HOME=" & JavaHomePath.Text)
-        SjisWriter.WriteLine("cd " & DarumaClientPath.Text)
+        SjisWriter.WriteLine("cd /d " & DarumaClientPath.Text)
         SjisWriter.WriteLine("CsvInsert.cmd " & sCmdArgs)
         SjisWriter.Close()
 
@@ -290,6 +292,7 @@ Public Class Form1
         End With
         myProcess.Start()
         myProcess.WaitForExit()
+        myProcess.Close()
 
         '//注８）一時ファイル(.bat)を削除する
         If (T0CB.Checked) Then
@@ -317,7 +320,7 @@ Public Class Form1
         '//注３）各オプションを、コマンドライン形式に変換する
         sCmdArgs = sCmdArgIP & sIPaddress
         If (sOutputFileName <> "") Then
-            sCmdArgs = sCmdArgs & sCmdArgOut & sOutputFileName
+            sCmdArgs = sCmdArgs & sCmdArgOut & """" & sOutputFileName & """"
         End If
         If (T0DB.Checked) Then
             sCmdArgs = sCmdArgs & sCmdArgDebug
@@ -328,7 +331,7 @@ Public Class Form1
                                                 , False _
                                                 , System.Text.Encoding.GetEncoding("shift_jis"))
         SjisWriter.WriteLine("set JAVA_HOME=" & JavaHomePath.Text)
-        SjisWriter.WriteLine("cd " & DarumaClientPath.Text)
+        SjisWriter.WriteLine("cd /d " & DarumaClientPath.Text)
         SjisWriter.WriteLine("ShowFeatureTypes.cmd " & sCmdArgs)
         SjisWriter.Close()
 
@@ -345,6 +348,7 @@ Public Class Form1
         End With
         myProcess.Start()
         myProcess.WaitForExit()
+        myProcess.Close()
 
         '//注６）一時ファイル(.bat)を削除する
         If (T0CB.Checked) Then
@@ -355,27 +359,31 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' SaveXMLFileDialog is shared by four buttons. Cancelling copies in the last file chosen on
-    ''' any tab.
+    ''' SaveXMLFileDialog is shared by four buttons. A box takes its FileName only when a file is
+    ''' chosen, as after a cancel it may still hold another tab's file.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        SaveXMLFileDialog.ShowDialog()
-        RegFileResultPathText.Text = SaveXMLFileDialog.FileName
+        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+            RegFileResultPathText.Text = SaveXMLFileDialog.FileName
+        End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        SaveXMLFileDialog.ShowDialog()
-        FeatureListPathText.Text = SaveXMLFileDialog.FileName
+        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+            FeatureListPathText.Text = SaveXMLFileDialog.FileName
+        End If
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        SaveXMLFileDialog.ShowDialog()
-        SubmitResultFilePathText.Text = SaveXMLFileDialog.FileName
+        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+            SubmitResultFilePathText.Text = SaveXMLFileDialog.FileName
+        End If
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        SaveXMLFileDialog.ShowDialog()
-        FeatureStructureFilePath.Text = SaveXMLFileDialog.FileName
+        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+            FeatureStructureFilePath.Text = SaveXMLFileDialog.FileName
+        End If
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -408,7 +416,7 @@ Public Class Form1
             sCmdArgs = sCmdArgs & sCmdArgXPath
         End If
         If (sOutputFileName <> "") Then
-            sCmdArgs = sCmdArgs & sCmdArgOut & sOutputFileName
+            sCmdArgs = sCmdArgs & sCmdArgOut & """" & sOutputFileName & """"
         End If
         sCmdArgs = sCmdArgs & sFeatureType & sNameSpace
 
@@ -417,7 +425,7 @@ Public Class Form1
                                                 , False _
                                                 , System.Text.Encoding.GetEncoding("shift_jis"))
         SjisWriter.WriteLine("set JAVA_HOME=" & JavaHomePath.Text)
-        SjisWriter.WriteLine("cd " & DarumaClientPath.Text)
+        SjisWriter.WriteLine("cd /d " & DarumaClientPath.Text)
         SjisWriter.WriteLine("DescribeFeatureType.cmd " & sCmdArgs)
         SjisWriter.Close()
 
@@ -434,6 +442,7 @@ Public Class Form1
         End With
         myProcess.Start()
         myProcess.WaitForExit()
+        myProcess.Close()
 
         '//注８）一時ファイル(.bat)を削除する
         If (T0CB.Checked) Then
@@ -444,16 +453,18 @@ Public Class Form1
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        ' FolderBrowserDialog1 is shared with the client-folder button. Cancelling keeps
-        ' SelectedPath from the last choice, which may be the other folder.
-        FolderBrowserDialog1.ShowDialog()
-        JavaHomePath.Text = FolderBrowserDialog1.SelectedPath
+        ' FolderBrowserDialog1 is shared with the client-folder button. The box takes SelectedPath
+        ' only when a folder is chosen, as after a cancel it may be the other folder.
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+            JavaHomePath.Text = FolderBrowserDialog1.SelectedPath
+        End If
 
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        FolderBrowserDialog1.ShowDialog()
-        DarumaClientPath.Text = FolderBrowserDialog1.SelectedPath
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+            DarumaClientPath.Text = FolderBrowserDialog1.SelectedPath
+        End If
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click

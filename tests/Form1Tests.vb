@@ -30,6 +30,13 @@ Public Class Form1Tests
     Public Sub RegisterListsTheSchemasFeatureType()
         Register()
         Assert.Equal({"Shelter " & Ns}, Types(XDocument.Load(Out("register.xml"))))
+        Dim spaced = Directory.CreateDirectory(Out("my docs")).FullName
+        File.Copy(Example("shelter.xsd"), Path.Combine(spaced, "shelter.xsd"))
+        Click(Function(f) f.RegBtn, Sub(f)
+                                        f.RegFilePathText.Text = Path.Combine(spaced, "shelter.xsd")
+                                        f.RegFileResultPathText.Text = Path.Combine(spaced, "register.xml")
+                                    End Sub)
+        Assert.Equal({"Shelter " & Ns}, Types(XDocument.Load(Path.Combine(spaced, "register.xml"))))
     End Sub
 
     <Fact>
@@ -74,7 +81,7 @@ Public Class Form1Tests
                                          f.FeatureListPathText.Text = list
                                          f.T0CB.Checked = False
                                      End Sub)
-        Assert.Equal({"set JAVA_HOME=/usr/lib/jvm/default-java", "cd " & Client, "ShowFeatureTypes.cmd  -host 127.0.0.2 -out " & list},
+        Assert.Equal({"set JAVA_HOME=/usr/lib/jvm/default-java", "cd /d " & Client, "ShowFeatureTypes.cmd  -host 127.0.0.2 -out """ & list & """"},
                      File.ReadAllLines(Batch, ShiftJis))
     End Sub
 
