@@ -32,10 +32,7 @@ Public Class Form1Tests
         Assert.Equal({"Shelter " & Ns}, Types(XDocument.Load(Out("register.xml"))))
         Dim spaced = Directory.CreateDirectory(Out("my docs")).FullName
         File.Copy(Example("shelter.xsd"), Path.Combine(spaced, "shelter.xsd"))
-        Click(Function(f) f.RegBtn, Sub(f)
-                                        f.RegFilePathText.Text = Path.Combine(spaced, "shelter.xsd")
-                                        f.RegFileResultPathText.Text = Path.Combine(spaced, "register.xml")
-                                    End Sub)
+        Register(Path.Combine(spaced, "shelter.xsd"), Path.Combine(spaced, "register.xml"))
         Assert.Equal({"Shelter " & Ns}, Types(XDocument.Load(Path.Combine(spaced, "register.xml"))))
     End Sub
 
@@ -127,10 +124,10 @@ Public Class Form1Tests
         Assert.Equal({"/Shelter/name", "/Shelter/address", "/Shelter/capacity"}, File.ReadAllLines(Out("describe.xml")))
     End Sub
 
-    Private Sub Register()
+    Private Sub Register(Optional ByVal schema As String = Nothing, Optional ByVal result As String = Nothing)
         Click(Function(f) f.RegBtn, Sub(f)
-                                        f.RegFilePathText.Text = Example("shelter.xsd")
-                                        f.RegFileResultPathText.Text = Out("register.xml")
+                                        f.RegFilePathText.Text = If(schema, Example("shelter.xsd"))
+                                        f.RegFileResultPathText.Text = If(result, Out("register.xml"))
                                     End Sub)
     End Sub
 
