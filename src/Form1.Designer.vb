@@ -43,7 +43,7 @@ Partial Class Form1
     Friend WithEvents RegFileSelectBtn As System.Windows.Forms.Button
     Friend WithEvents RegFilePathText As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents SavePathText As System.Windows.Forms.Button
+    Friend WithEvents SaveFileSelectBtn As System.Windows.Forms.Button
     Friend WithEvents SaveFilePathText As System.Windows.Forms.TextBox
     Friend WithEvents GetBtn As System.Windows.Forms.Button
     Friend WithEvents Label10 As System.Windows.Forms.Label
@@ -141,7 +141,7 @@ Partial Class Form1
         Me.TabPage4 = New System.Windows.Forms.TabPage()
         Me.T3Combo = New System.Windows.Forms.ComboBox()
         Me.Label15 = New System.Windows.Forms.Label()
-        Me.SavePathText = New System.Windows.Forms.Button()
+        Me.SaveFileSelectBtn = New System.Windows.Forms.Button()
         Me.SaveFilePathText = New System.Windows.Forms.TextBox()
         Me.GetBtn = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
@@ -506,7 +506,7 @@ Partial Class Form1
         '
         Me.TabPage4.Controls.Add(Me.T3Combo)
         Me.TabPage4.Controls.Add(Me.Label15)
-        Me.TabPage4.Controls.Add(Me.SavePathText)
+        Me.TabPage4.Controls.Add(Me.SaveFileSelectBtn)
         Me.TabPage4.Controls.Add(Me.SaveFilePathText)
         Me.TabPage4.Controls.Add(Me.GetBtn)
         Me.TabPage4.Controls.Add(Me.Label10)
@@ -538,13 +538,13 @@ Partial Class Form1
         Me.Label15.TabIndex = 21
         Me.Label15.Text = "[ エンコード指定 ]"
         '
-        'SavePathText
+        'SaveFileSelectBtn
         '
-        Me.SavePathText.Location = New System.Drawing.Point(456, 152)
-        Me.SavePathText.Name = "SavePathText"
-        Me.SavePathText.Size = New System.Drawing.Size(48, 24)
-        Me.SavePathText.TabIndex = 19
-        Me.SavePathText.Text = "保存"
+        Me.SaveFileSelectBtn.Location = New System.Drawing.Point(456, 152)
+        Me.SaveFileSelectBtn.Name = "SaveFileSelectBtn"
+        Me.SaveFileSelectBtn.Size = New System.Drawing.Size(48, 24)
+        Me.SaveFileSelectBtn.TabIndex = 19
+        Me.SaveFileSelectBtn.Text = "保存"
         '
         'SaveFilePathText
         '

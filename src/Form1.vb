@@ -143,7 +143,7 @@ Public Class Form1
         ReqFilePathText.Text = OpenReqFileDialog.FileName
     End Sub
 
-    Private Sub SavePathText_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SavePathText.Click
+    Private Sub SaveFileSelectBtn_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveFileSelectBtn.Click
         SaveFileDialog.ShowDialog()
         SaveFilePathText.Text = SaveFileDialog.FileName
     End Sub
