@@ -363,25 +363,25 @@ Public Class Form1
     ''' chosen, as after a cancel it may still hold another tab's file.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+        If SaveXMLFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             RegFileResultPathText.Text = SaveXMLFileDialog.FileName
         End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+        If SaveXMLFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             FeatureListPathText.Text = SaveXMLFileDialog.FileName
         End If
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+        If SaveXMLFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             SubmitResultFilePathText.Text = SaveXMLFileDialog.FileName
         End If
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        If SaveXMLFileDialog.ShowDialog() = DialogResult.OK Then
+        If SaveXMLFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             FeatureStructureFilePath.Text = SaveXMLFileDialog.FileName
         End If
     End Sub
@@ -455,14 +455,14 @@ Public Class Form1
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ' FolderBrowserDialog1 is shared with the client-folder button. The box takes SelectedPath
         ' only when a folder is chosen, as after a cancel it may be the other folder.
-        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             JavaHomePath.Text = FolderBrowserDialog1.SelectedPath
         End If
 
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+        If FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             DarumaClientPath.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub
